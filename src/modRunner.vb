@@ -175,6 +175,9 @@ Module modRunner
             GlobintKanaalPriority = GlobdtScanBankKanalen.Rows(GlobintBankScanKanaalPositie)("priority")
             GlobintKanaalSquelch = GlobdtScanBankKanalen.Rows(GlobintBankScanKanaalPositie)("squelch")
             GlobintKanaalStepsize = GlobdtScanBankKanalen.Rows(GlobintBankScanKanaalPositie)("step")
+            GlobintKanaalTone = GlobdtScanBankKanalen.Rows(GlobintBankScanKanaalPositie)("tone")
+            GlobintKanaalCTCSS = GlobdtScanBankKanalen.Rows(GlobintBankScanKanaalPositie)("ctcss")
+            GlobintKanaalDCS = GlobdtScanBankKanalen.Rows(GlobintBankScanKanaalPositie)("dcs")
         Catch Ex As Exception
 
         End Try
