@@ -41,12 +41,12 @@ Public Class frmEditRanges
 
     Private Sub butCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCancel.Click
 
-        ' Cancel also returns OK, and the bank list is reloaded either way.
+        ' Cancel also returns OK, and the range list is reloaded either way.
         Me.DialogResult = DialogResult.OK
         Me.Close()
 
         ' oude ranges opnieuw inlezen
-        LeesBanken(frmMain.cmbBanken)
+        LeesRanges()
 
     End Sub
 
@@ -100,7 +100,7 @@ Public Class frmEditRanges
             DatabaseCommand(strSQLquery)
             LeesRanges()
 
-            ' Closes the dialog and reloads the bank list, the same as Cancel.
+            ' Closes the dialog and reloads the range list, the same as Cancel.
             butCancel_Click(sender, e)
         Catch ex As Exception
             MsgBox("Settings cannot be saved. " & Err.Description, MsgBoxStyle.Critical)
