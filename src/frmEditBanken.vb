@@ -524,9 +524,9 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
                     DatabaseCommand(strSQL)
 
                     ' MR reply fields by position: 2 freq, 3 step, 4 shift, 5 reverse, 6 tone, 7
-                    ' ctcss, 8 dcs, 9 tone freq, 10 CTCSS freq, 11 DCS code, 12 offset freq, 13
-                    ' mode, 14 lockout. Priority, att and squelch are not set here and stay as the
-                    ' insert left them.
+                    ' ctcss, 8 dcs, 9 tone freq, 10 CTCSS freq, 11 DCS code (stored as its position
+                    ' in arrDCScode), 12 offset freq, 13 mode, 14 lockout. Priority, att and
+                    ' squelch are not set here and stay as the insert left them.
                     strSQL = "UPDATE channels SET channel=" & intGeheugen & ", " &
                     "freqname='" & SqlTekst(strAntwoord) & "', " &
                     "freqdescription='" & SqlTekst(strAntwoord) & "', " &
@@ -539,7 +539,7 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
                     "ctcss= " & strKanaalsplit(7) & ", " &
                     "ctcssfreq= " & strKanaalsplit(10) & ", " &
                     "dcs= " & strKanaalsplit(8) & ", " &
-                    "dcscode= " & strKanaalsplit(11) & ", " &
+                    "dcscode= " & arrDCScode.IndexOf(strKanaalsplit(11)) & ", " &
                      "reverse= " & strKanaalsplit(5) & ", " &
                      "lockout=" & strKanaalsplit(14) & ", " &
                     "mode= " & strKanaalsplit(13) & " " &
