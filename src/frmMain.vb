@@ -147,7 +147,9 @@ Public Class frmMain
     End Sub
 
     Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
-        Application.Exit()
+        ' Closing the main window ends the program through FormClosed, which saves the settings;
+        ' under Mono, Application.Exit closes the forms without raising FormClosed.
+        Close()
     End Sub
 
     Private Sub InfoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfoToolStripMenuItem1.Click
