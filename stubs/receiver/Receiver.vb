@@ -1,7 +1,8 @@
 ' Stand-in for the handheld receiver, which is a device and is not rebuilt here. It answers the
 ' commands that DalraVio sends: one CR-ended line in on standard input, one CR-ended reply out on
 ' standard output, command names in any case. Its arguments are the frequencies (Hz) that are on
-' the air: "BY 1" answers busy while one of them is tuned. stubs/run puts it behind a serial port.
+' the air: "BY 1" answers busy while one of them is tuned. Each line received is also written to
+' standard error, which stubs/run keeps as the receiver's log. stubs/run puts it behind a serial port.
 Module Receiver
 
     ' Settings that are set with "XX value" and read back with "XX"
@@ -25,6 +26,7 @@ Module Receiver
         Dim teken As Integer = invoer.ReadByte()
         While teken >= 0
             If teken = 13 Then
+                Console.Error.WriteLine(regel.ToString)
                 Dim antwoord() As Byte = Text.Encoding.ASCII.GetBytes(Beantwoord(regel.ToString) & Chr(13))
                 uitvoer.Write(antwoord, 0, antwoord.Length)
                 uitvoer.Flush()
