@@ -41,9 +41,9 @@ Module modRunner
             End If
 
             ' The scan advances when the hold has expired with no signal, when priority forces it,
-            ' or when delay is off. Delay type 1 also advances once the hold expires, even while
-            ' busy.
-            If (GlobintDelayed <= 0 And Not GlobboolBusy) Or GlobForceScan Or frmMain.chkUseDelay.Checked = False Or (GlobintDelayed <= 0 And frmMain.cmbDelayType.SelectedIndex = 1) Then
+            ' or when delay is off. Delay type 1 also advances once a running hold expires, even
+            ' while busy.
+            If (GlobintDelayed <= 0 And Not GlobboolBusy) Or GlobForceScan Or frmMain.chkUseDelay.Checked = False Or (Pause And GlobintDelayed <= 0 And frmMain.cmbDelayType.SelectedIndex = 1) Then
                 Select Case GlobTaakSoort
                     Case "scanbank" : Scanbank()
                     Case "scanrange" : ScanRange()
