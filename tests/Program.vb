@@ -12,7 +12,7 @@ Module Program
 
     Public Const OnAir As Integer = 145500000
 
-    ''' <summary>Whether Timer1 ran when the main window had opened; Run stops it for the test.</summary>
+    ''' <summary>Whether Timer1 ran when the main window opened; Start stops it for the test.</summary>
     Public TimerStarted As Boolean
 
     Private intLogRegels As Integer = 0
@@ -43,7 +43,7 @@ Module Program
     ''' <summary>
     ''' Starts the program on the database in the current folder with the state of a new process,
     ''' runs the test once the main window is open, then closes the window. The scan timer is
-    ''' stopped: Tick runs it.
+    ''' stopped before its first tick: Tick runs it.
     ''' </summary>
     Sub Start(ByVal test As Action)
         For Each lijst As ArrayList In {arrStepsize, arrModes, arrSquelchValues, arrKanaalStepsize, arrToneFrequency, arrDCScode}
@@ -63,15 +63,20 @@ Module Program
         GlobLastSendMode = 0
         GlobStatusLamp = 0
         GlobStatuslampForced = 0
+        ' The receiver starts where no signal is
+        objSerialPort.Initialise("/dev/ttyUSB0")
+        SendCommand("fq 00000000000,0")
         Received()
 
         Dim failure As Exception = Nothing
+        Dim form As frmMain = Window
+        AddHandler form.Load, Sub()
+                                  TimerStarted = form.Timer1.Enabled
+                                  form.Timer1.Stop()
+                              End Sub
         Dim idle As EventHandler = Nothing
         idle = Sub()
                    RemoveHandler Application.Idle, idle
-                   Dim form As frmMain = Window
-                   TimerStarted = form.Timer1.Enabled
-                   form.Timer1.Stop()
                    Try
                        test()
                    Catch ex As Exception

@@ -15,7 +15,7 @@ Public Class StartTests
                     Assert.Equal(1, GlobdtIgnoreFrequencies.Rows.Count)
                     Assert.Equal("ID TH-F7", .MenuStrip1.Items(1).Text.Trim)
                 End With
-                Assert.Equal({"id", "BC 1", "VMC 1,0", "SQ 1,04", "lmp"}, Received().Take(5))
+                Assert.Equal({"id", "BC 1", "VMC 1,0", "SQ 1,04", "lmp"}, Received())
                 Assert.True(TimerStarted)
                 Assert.Equal("scanbank", GlobTaakSoort)
             End Sub,
