@@ -77,6 +77,7 @@ Module Program
         Dim idle As EventHandler = Nothing
         idle = Sub()
                    RemoveHandler Application.Idle, idle
+                   BewaakDialogen()
                    Try
                        test()
                    Catch ex As Exception
@@ -85,7 +86,10 @@ Module Program
                    If Not form.IsDisposed Then form.Close()
                End Sub
         AddHandler Application.Idle, idle
+        DialoogFout = Nothing
         modInitialiseren.Main()
+        Bewaker.Dispose()
+        failure = If(failure, DialoogFout)
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -105,43 +109,57 @@ Module Program
         Return nieuw
     End Function
 
+    Private ReadOnly Stappen As New Queue(Of Action(Of Form))
+    Private ReadOnly Behandeld As New List(Of Form)
+    Private DialoogFout As Exception
+    Private Bewaker As Timer
+
+    ''' <summary>
+    ''' Watches, from the program's message loop, for each dialog that the program shows: the next
+    ''' step of WithDialogs runs on it, and a dialog that no step expects fails the test and is
+    ''' closed, so that a test can't hang on it.
+    ''' </summary>
+    Private Sub BewaakDialogen()
+        Dim klok As New Timer With {.Interval = 50}
+        Bewaker = klok
+        AddHandler klok.Tick,
+            Sub()
+                Dim dialoog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(
+                    Function(f) f.Modal AndAlso f.Visible AndAlso Not Behandeld.Contains(f))
+                If dialoog Is Nothing Then Return
+                klok.Dispose()
+                Behandeld.Add(dialoog)
+                Dim verborgen As EventHandler = Nothing
+                verborgen = Sub()
+                                RemoveHandler dialoog.VisibleChanged, verborgen
+                                Behandeld.Remove(dialoog)
+                            End Sub
+                AddHandler dialoog.VisibleChanged, verborgen
+                BewaakDialogen()    ' a step may open the next dialog
+                Try
+                    If Stappen.Count = 0 Then Throw New InvalidOperationException("Unexpected dialog: " & dialoog.Text)
+                    Stappen.Dequeue()(dialoog)
+                Catch ex As Exception
+                    If DialoogFout Is Nothing Then DialoogFout = ex
+                    dialoog.Close()
+                End Try
+            End Sub
+        klok.Start()
+    End Sub
+
     ''' <summary>
     ''' Runs open, which shows dialogs. Each step runs, in order, on the next dialog that the
-    ''' program shows, from the program's message loop, and must close or answer it.
+    ''' program shows, and must close or answer it.
     ''' </summary>
     Sub WithDialogs(ByVal open As Action, ByVal ParamArray steps() As Action(Of Form))
-        Dim stappen As New Queue(Of Action(Of Form))(steps)
-        Dim behandeld As New List(Of Form)
-        Dim failure As Exception = Nothing
-        Dim klok As Timer = Nothing
-        Dim wacht As Action = Nothing
-        wacht = Sub()
-                    klok = New Timer With {.Interval = 50}
-                    Dim dezeKlok As Timer = klok
-                    AddHandler klok.Tick,
-                        Sub()
-                            behandeld.RemoveAll(Function(f) Not f.Visible)
-                            Dim dialoog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(
-                                Function(f) f.Modal AndAlso f.Visible AndAlso Not behandeld.Contains(f))
-                            If dialoog Is Nothing Then Return
-                            dezeKlok.Stop()
-                            behandeld.Add(dialoog)
-                            Dim stap As Action(Of Form) = stappen.Dequeue()
-                            If stappen.Count > 0 Then wacht()
-                            Try
-                                stap(dialoog)
-                            Catch ex As Exception
-                                If failure Is Nothing Then failure = ex
-                                dialoog.Close()
-                            End Try
-                        End Sub
-                    klok.Start()
-                End Sub
-        wacht()
+        For Each stap As Action(Of Form) In steps
+            Stappen.Enqueue(stap)
+        Next
         open()
-        klok.Stop()
-        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
-        Assert.Empty(stappen)
+        Dim intOver As Integer = Stappen.Count
+        Stappen.Clear()
+        If DialoogFout IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(DialoogFout).Throw()
+        Assert.Equal(0, intOver)
     End Sub
 
     ''' <summary>Raises a control's event as the user's input does, through its On... method.</summary>
