@@ -147,9 +147,10 @@ Public Class frmMain
     End Sub
 
     Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
-        ' Closing the main window ends the program through FormClosed, which saves the settings;
-        ' under Mono, Application.Exit closes the forms without raising FormClosed.
-        Close()
+        ' The window closes once the menu is done with this click: under Mono, closing it from
+        ' inside the click leaves the menu on a disposed window and the program running, and
+        ' Application.Exit raises no FormClosed, which saves the settings.
+        BeginInvoke(New MethodInvoker(AddressOf Close))
     End Sub
 
     Private Sub InfoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfoToolStripMenuItem1.Click
