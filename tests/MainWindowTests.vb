@@ -348,6 +348,7 @@ Public Class MainWindowTests
                 form = Window
                 form.chkUseDelay.Checked = True
                 form.CloseToolStripMenuItem.PerformClick()
+                ClosesItself = True
             End Sub)
         Assert.True(form.IsDisposed)
         Assert.Equal(1, CInt(Value("SELECT UseDelay FROM driver")))

@@ -15,6 +15,12 @@ Module Program
     ''' <summary>Whether Timer1 ran when the main window opened; Start stops it for the test.</summary>
     Public TimerStarted As Boolean
 
+    ''' <summary>
+    ''' Set by a test whose action closes the main window through the program's message loop:
+    ''' Start then leaves the window to the program, for 5 seconds at most.
+    ''' </summary>
+    Public ClosesItself As Boolean
+
     Private intLogRegels As Integer = 0
 
     Public ReadOnly Property Window As frmMain
@@ -74,6 +80,8 @@ Module Program
                                   TimerStarted = form.Timer1.Enabled
                                   form.Timer1.Stop()
                               End Sub
+        Dim waakhond As Timer = Nothing
+        ClosesItself = False
         Dim idle As EventHandler = Nothing
         idle = Sub()
                    RemoveHandler Application.Idle, idle
@@ -83,12 +91,23 @@ Module Program
                    Catch ex As Exception
                        failure = ex
                    End Try
-                   If Not form.IsDisposed Then form.Close()
+                   If Not ClosesItself Then
+                       form.Close()
+                   Else
+                       waakhond = New Timer With {.Interval = 5000}
+                       AddHandler waakhond.Tick, Sub()
+                                                     waakhond.Stop()
+                                                     failure = New InvalidOperationException("The program did not close its window")
+                                                     form.Close()
+                                                 End Sub
+                       waakhond.Start()
+                   End If
                End Sub
         AddHandler Application.Idle, idle
         DialoogFout = Nothing
         modInitialiseren.Main()
         Bewaker.Dispose()
+        If waakhond IsNot Nothing Then waakhond.Dispose()
         failure = If(failure, DialoogFout)
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
