@@ -88,6 +88,7 @@ Public Class MainWindowTests
     Sub PriorityChannelsAreVisitedEachIntervalThenTheScanGoesOnWhereItWas()
         Run(Sub()
                 Window.chkUsePriorityScan.Checked = True    ' every 2 secs
+                GloBdintPrioStartTime = Now
                 Tick()
                 Assert.Equal(146100000, GlobintFrequency)
                 Threading.Thread.Sleep(2100)
