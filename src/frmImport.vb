@@ -76,9 +76,10 @@ Public Class frmImport
                 sStepSize = BepaalStepSize(cFreq)
                 ' Padding before Substring keeps short names and descriptions from throwing; they
                 ' are cut to 8 and 50 characters. Val always reads a period as the decimal point,
-                ' so "145.5" becomes 145500000 Hz; text without a leading number gives 0.
+                ' so "145.5" becomes 145500000 Hz, rounded to the nearest Hz; text without a leading
+                ' number gives 0.
                 sSQL = "INSERT INTO channels (channel, bankname, freqname, freqdescription, freq , mode, step) values (" & Counter & ",'" & _
-                       Replace(cmbBankList.Text, "'", "''") & "','" & Replace(Trim(cName.PadRight(8).Substring(0, 8)), "'", "''") & "','" & Replace(Trim(cDescription.PadRight(50).Substring(0, 50)), "'", "''") & "'," & Int(Val(cFreq) * 1000000) & "," & cMode & "," & sStepSize & ")"
+                       Replace(cmbBankList.Text, "'", "''") & "','" & Replace(Trim(cName.PadRight(8).Substring(0, 8)), "'", "''") & "','" & Replace(Trim(cDescription.PadRight(50).Substring(0, 50)), "'", "''") & "'," & Math.Round(Val(cFreq) * 1000000) & "," & cMode & "," & sStepSize & ")"
                 DatabaseCommand(sSQL)
                 Counter += 1
             End While

@@ -90,9 +90,10 @@ Module modPublicVarsFuncs
         Dim intStepSize As Integer = 0
         Dim strFeedback As String
         Dim strSendFrequency As String
-        ' Converts MHz text to an 11-digit Hz string, e.g. "145.5" -> 145500000 -> "00145500000".
+        ' Converts MHz text to an 11-digit Hz string, e.g. "145.5" -> 145500000 -> "00145500000",
+        ' rounded to the nearest Hz: 128.0125 * 1000000 is 128012499.99999999 in floating point.
         ' Val reads only the leading number, so text that does not start with a number gives 0.
-        strSendFrequency = Int(Val(strFrequency) * 1000000).ToString.PadLeft(11, "0")
+        strSendFrequency = Math.Round(Val(strFrequency) * 1000000).ToString.PadLeft(11, "0")
         strFeedback = "N"
         For x = 0 To 9
             strFeedback = SendCommand("fq " & strSendFrequency & "," & x.ToString)

@@ -38,13 +38,13 @@ Public Class EditorTests
                                  Assert.Equal("145.50000", editor.dgridKanalen.Rows(0).Cells(1).Value)
                                  SelectSlot(editor, 3)
                                  Assert.Equal("", editor.txtChannelName.Text)
-                                 editor.txtFreq.Text = "145.5125"
+                                 editor.txtFreq.Text = "128.0125"
                                  editor.txtChannelName.Text = "NEW"
                                  editor.butSaveChannel.PerformClick()
-                                 Assert.Equal("145.51250", editor.dgridKanalen.Rows(3).Cells(1).Value)
+                                 Assert.Equal("128.01250", editor.dgridKanalen.Rows(3).Cells(1).Value)
                              End Sub)
-                ' 6.25 kHz is the first step that the receiver takes for 145.5125 MHz
-                Assert.Equal(1, CInt(Value("SELECT step FROM channels WHERE channel=3 AND freqname='NEW' AND freq=145512500")))
+                ' 6.25 kHz is the first step that the receiver takes for 128.0125 MHz
+                Assert.Equal(1, CInt(Value("SELECT step FROM channels WHERE channel=3 AND freqname='NEW' AND freq=128012500")))
                 Assert.Equal(2, Window.cmbChannels.Items.Count)
             End Sub)
     End Sub
@@ -157,8 +157,8 @@ Public Class EditorTests
     <Fact>
     Sub ImportReplacesTheBanksChannelsWithTheFilesInItsOrder()
         Run(Sub()
-                Import({"146.0125;am;TOWER;Airport tower", "145.5;FM;CALL;Calling"}, "Import done succesfully!")
-                Assert.Equal("0:146012500 1:145500000", Slots("Bank 1"))
+                Import({"128.0125;am;TOWER;Airport tower", "145.5;FM;CALL;Calling"}, "Import done succesfully!")
+                Assert.Equal("0:128012500 1:145500000", Slots("Bank 1"))
                 Dim kanaal As DataRow = DatabaseLeesDataTabel("SELECT * FROM channels WHERE channel=0").Rows(0)
                 Assert.Equal({"TOWER", "Airport tower", "2", "1"}, {kanaal("freqname"), kanaal("freqdescription"), kanaal("mode").ToString, kanaal("step").ToString})
             End Sub,
