@@ -7,6 +7,18 @@ Public Class frmMain
         If butScanBank.Text = "Scan bank" Then
             GlobTaakSoort = "scanbank"
         Else
+            ' During a priority visit the position is a priority channel's copy after the bank's
+            ' own rows, past the last line of cmbChannels: the channel's own row is chosen
+            ' instead, and the visit ends.
+            If GlobintBankScanKanaalPositie >= cmbChannels.Items.Count Then
+                For intRij As Integer = 0 To cmbChannels.Items.Count - 1
+                    If GlobdtScanBankKanalen.Rows(intRij)("channel") = GlobdtScanBankKanalen.Rows(GlobintBankScanKanaalPositie)("channel") Then
+                        GlobintBankScanKanaalPositie = intRij
+                        Exit For
+                    End If
+                Next
+                GloBdintPrioStaatAan = 0
+            End If
             ' Setting SelectedIndex raises cmbChannels_SelectedIndexChanged, which also forces a
             ' scan of that channel.
             cmbChannels.SelectedIndex = GlobintBankScanKanaalPositie

@@ -106,6 +106,23 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Sub StopScanDuringAPriorityVisitStaysOnThatChannel()
+        Run(Sub()
+                Window.chkUsePriorityScan.Checked = True
+                GloBdintPrioStartTime = Now.AddSeconds(-3)
+                Tick()      ' the priority visit: channel 1's copy after the bank's rows
+                Window.butScanBank.PerformClick()       ' Stop scan
+                Tick(2)
+                Assert.Equal(1, Window.cmbChannels.SelectedIndex)
+                Assert.Equal("scankanaal", GlobTaakSoort)
+                Assert.Equal(OnAir, GlobintFrequency)
+            End Sub,
+            "UPDATE channels SET freq=146000000",
+            Channel("Bank 1", 1, OnAir, "priority=1"),
+            Channel("Bank 1", 2, 146200000))
+    End Sub
+
+    <Fact>
     Sub ChoosingABankReloadsItsChannelsAndTheScan()
         Run(Sub()
                 Window.cmbBanken.SelectedIndex = 1
