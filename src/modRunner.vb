@@ -40,35 +40,10 @@ Module modRunner
                 End If
             End If
 
-            ' The scan advances when the hold has expired with no signal, when priority forces it,
-            ' or when delay is off. Delay type 1 also advances once a running hold expires, even
-            ' while busy.
-            If (GlobintDelayed <= 0 And Not GlobboolBusy) Or GlobForceScan Or frmMain.chkUseDelay.Checked = False Or (Pause And GlobintDelayed <= 0 And frmMain.cmbDelayType.SelectedIndex = 1) Then
-                Select Case GlobTaakSoort
-                    Case "scanbank" : Scanbank()
-                    Case "scanrange" : ScanRange()
-                    Case "scankanaal" : ScanKanaal()
-                End Select
-
-                GlobForceScan = False
-            End If
-            Dim tb_row As DataRow
-            If frmMain.chkUseIgnore.Checked = True Then
-                If GlobTaakSoort = "scanrange" Then
-                    ' Find needs a primary key on frequency. An ignored frequency skips tuning,
-                    ' busy handling and logging, and the next tick steps past it.
-                    tb_row = GlobdtIgnoreFrequencies.Rows.Find(GlobintFrequency)
-
-                    If tb_row IsNot Nothing Then
-                        frmMain.Timer1.Start()
-
-                        Exit Sub
-                    End If
-
-                End If
-
-            End If
-            If GlobboolBusy = True Then
+            ' The busy state is acted on before the scan advances, for the frequency it was read
+            ' on. After an ignore skip that frequency was never tuned and the receiver still sits on
+            ' the previous one, so there is no hit.
+            If GlobboolBusy = True And GlobintFrequency = GlobLastSendFrequency Then
                 If SendCommand(("MD")).ToString.Substring(3, 1) <> GlobintMode.ToString Then
                     SendCommand("MD " & GlobintMode.ToString)
                 End If
@@ -107,6 +82,34 @@ Module modRunner
                 End If
             End If
 
+            ' The scan advances when the hold has expired with no signal, when priority forces it,
+            ' or when delay is off. Delay type 1 also advances once a running hold expires, even
+            ' while busy.
+            If (GlobintDelayed <= 0 And Not GlobboolBusy) Or GlobForceScan Or frmMain.chkUseDelay.Checked = False Or (Pause And GlobintDelayed <= 0 And frmMain.cmbDelayType.SelectedIndex = 1) Then
+                Select Case GlobTaakSoort
+                    Case "scanbank" : Scanbank()
+                    Case "scanrange" : ScanRange()
+                    Case "scankanaal" : ScanKanaal()
+                End Select
+
+                GlobForceScan = False
+            End If
+            Dim tb_row As DataRow
+            If frmMain.chkUseIgnore.Checked = True Then
+                If GlobTaakSoort = "scanrange" Then
+                    ' Find needs a primary key on frequency. An ignored frequency is not tuned, so
+                    ' it gets no busy handling or logging, and the next tick steps past it.
+                    tb_row = GlobdtIgnoreFrequencies.Rows.Find(GlobintFrequency)
+
+                    If tb_row IsNot Nothing Then
+                        frmMain.Timer1.Start()
+
+                        Exit Sub
+                    End If
+
+                End If
+
+            End If
             AansturenScanner()
             PutOnDisplay()
         Catch Ex As Exception
@@ -186,6 +189,8 @@ Module modRunner
 
     Sub ScanRange()
         Try
+            ' The marker is drawn for the frequency whose busy state this pass read, before the step.
+            PutSpectrum()
             If GlobintScanRangeDown = 1 Then
                 ' Steps are in kHz and the frequency is in Hz, so an entry of 5 moves 5000 Hz.
                 GlobintFrequency -= Val(arrKanaalStepsize(GlobintStepSize)) * 1000
@@ -199,8 +204,6 @@ Module modRunner
             If GlobintFrequency < GlobintFrequencyLo Then
                 GlobintFrequency = GlobintFrequencyHi
             End If
-
-            PutSpectrum()
         Catch Ex As Exception
 
         End Try

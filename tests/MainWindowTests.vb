@@ -37,6 +37,16 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Sub WithoutDelayTheHitIsCountedAndLoggedOnTheBusyChannel()
+        Run(Sub()
+                Tick(3)     ' channel 1, channel 0, then its signal while the scan moves on
+                Assert.Equal({1, 0}, {CInt(Value("SELECT callcounter FROM channels WHERE channel=0")), CInt(Value("SELECT callcounter FROM channels WHERE channel=1"))})
+                Assert.EndsWith("145.50000  0  Calling channel", Window.lstLog.Items(0).ToString)
+            End Sub,
+            Channel("Bank 1", 1, 146000000))
+    End Sub
+
+    <Fact>
     Sub HigherAttenuatorAndSquelchAreSentBeforeTuningLowerOnesAfter()
         Run(Sub()
                 Received()
