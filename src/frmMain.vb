@@ -159,10 +159,12 @@ Public Class frmMain
     End Sub
 
     Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
-        ' The window closes once the menu is done with this click: under Mono, closing it from
-        ' inside the click leaves the menu on a disposed window and the program running, and
-        ' Application.Exit raises no FormClosed, which saves the settings.
-        BeginInvoke(New MethodInvoker(AddressOf Close))
+        ' The window closes on Timer1's next tick, after its pass: the menu is done with this click
+        ' by then, and no pass is running. Under Mono, closing it from inside the click leaves the
+        ' menu on a disposed window and the program running; so does closing it inside a pass
+        ' (SendCommand pumps events), whose rest then makes a new, hidden frmMain. Application.Exit
+        ' raises no FormClosed, which saves the settings.
+        AddHandler Timer1.Tick, Sub() Close()
     End Sub
 
     Private Sub InfoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfoToolStripMenuItem1.Click

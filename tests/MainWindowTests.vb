@@ -375,7 +375,15 @@ Public Class MainWindowTests
         Run(Sub()
                 form = Window
                 form.chkUseDelay.Checked = True
-                form.CloseToolStripMenuItem.PerformClick()
+                ' Clicked in the opened menu while Timer1 runs a pass, as a user's click comes. A
+                ' close inside the pass is refused here: under Mono it leaves the program running.
+                Dim blnInPass As Boolean = True
+                AddHandler form.FormClosing, Sub(s, e) e.Cancel = blnInPass
+                form.FileToolStripMenuItem.ShowDropDown()
+                form.BeginInvoke(New MethodInvoker(AddressOf form.CloseToolStripMenuItem.PerformClick))
+                Tick()
+                blnInPass = False
+                form.Timer1.Start()
                 ClosesItself = True
             End Sub)
         Assert.True(form.IsDisposed)
