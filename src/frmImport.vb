@@ -3,9 +3,6 @@ Public Class frmImport
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         If MsgBox("The channels in bank " & cmbBankList.Text & " will be erased an filled with the imported channels." & vbCrLf & "Would you like to continue?", vbInformation + vbYesNo, "Read memomory") = vbYes Then
             Cursor = Cursors.WaitCursor
-            ' Doubling single quotes keeps the bank name inside the SQL literal. The bank is
-            ' emptied first so the import replaces its channels.
-            DatabaseCommand("delete from channels where bankname='" & Replace(cmbBankList.Text, "'", "''") & "'")
             DoImportFile()
             Cursor = Cursors.Default
         End If
@@ -36,13 +33,18 @@ Public Class frmImport
 
     ''' <summary>
     ''' Each line reads frequency;mode;name;description, with frequency in MHz. A line with fewer
-    ''' than four fields throws and ends the import there; rows already inserted stay.
+    ''' than four fields throws and ends the import there; rows already inserted stay. A file that
+    ''' can't be opened leaves the bank as it was.
     ''' </summary>
     Private Sub DoImportFile()
         Dim GefilterdeString() As String
         Dim sRecord As String
-        Dim wStream As System.IO.StreamReader = New System.IO.StreamReader(txtImportfile.Text)
+        Dim wStream As System.IO.StreamReader = Nothing
         Try
+            wStream = New System.IO.StreamReader(txtImportfile.Text)
+            ' Doubling single quotes keeps the bank name inside the SQL literal. The bank is
+            ' emptied once the file is open, so the import replaces its channels.
+            DatabaseCommand("delete from channels where bankname='" & Replace(cmbBankList.Text, "'", "''") & "'")
             Dim Counter As Integer
             Dim cFreq As String
             Dim cName As String
@@ -86,6 +88,8 @@ Public Class frmImport
             MsgBox("Import done succesfully!", MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox("Import did not succeed.", MsgBoxStyle.Critical)
+        Finally
+            If wStream IsNot Nothing Then wStream.Close()
         End Try
     End Sub
 

@@ -138,7 +138,7 @@ Public Class EditorTests
 
     Private Sub Import(ByVal regels() As String, ByVal strMelding As String)
         Dim strBestand As String = IO.Path.Combine(Environment.CurrentDirectory, "import.csv")
-        IO.File.WriteAllLines(strBestand, regels)
+        If regels IsNot Nothing Then IO.File.WriteAllLines(strBestand, regels)
         InBankEditor(Sub(editor) editor.butImport.PerformClick(),
                      Sub(f)
                          Dim dialoog As frmImport = f
@@ -170,6 +170,15 @@ Public Class EditorTests
         Run(Sub()
                 Import({"145.5;FM;CALL;Calling", "146.0;FM"}, "Import did not succeed.")
                 Assert.Equal("0:145500000", Slots("Bank 1"))
+            End Sub,
+            Channel("Bank 1", 5, 146500000))
+    End Sub
+
+    <Fact>
+    Sub AFileThatCantBeOpenedLeavesTheBankAsItWas()
+        Run(Sub()
+                Import(Nothing, "Import did not succeed.")
+                Assert.Equal("0:145500000 5:146500000", Slots("Bank 1"))
             End Sub,
             Channel("Bank 1", 5, 146500000))
     End Sub
