@@ -164,8 +164,8 @@ Module modInitialiseren
                 ' so the UPDATE branch writes the values.
                 If dtTable.Rows.Count = 0 Then
                     ' Goedmaken tabel, kan 0 rows hebben
-                    strSQL = "INSERT INTO driver"
-                    DatabaseCommand(strSQL)
+                    strSQL = "INSERT INTO driver (UseDelay) values (?)"
+                    DatabaseCommand(strSQL, 0)
                     ' Aanroepen terug zodat de volgende keer de aanpassing wordt gedaan
                     SaveDesktopSettings()
                 Else

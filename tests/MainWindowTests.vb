@@ -347,6 +347,7 @@ Public Class MainWindowTests
                     .cmbBanken.SelectedIndex = 1
                 End With
             End Sub,
+            "DELETE FROM driver",
             Channel("Bank 2", 0, 146000000))
         Start(Sub()
                   With Window
