@@ -27,10 +27,8 @@ CREATE TABLE channels (
     callcounter INT DEFAULT 0
 );
 
--- The range list shows "name  -  lo  -  hi" and a range is looked up by the text before the
--- first "-", separator spaces included, so trailing spaces are ignored when names are compared.
 CREATE TABLE ranges (
-    rangename TEXT COLLATE RTRIM DEFAULT '',
+    rangename TEXT DEFAULT '',
     freqlo INT DEFAULT 0,
     freqhi INT DEFAULT 0,
     step INT DEFAULT 0,

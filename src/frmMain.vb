@@ -147,7 +147,7 @@ Public Class frmMain
 
         ' Only the text before the first "-" of the range line is passed to the editor.
         strFreqWaarden = strGeselecteerdeRegel.Split("-")
-        frmEditRanges.Initialiseren(strFreqWaarden(0))
+        frmEditRanges.Initialiseren(Trim(strFreqWaarden(0)))
         frmEditRanges.ShowDialog()
         Verwerktaak()
     End Sub

@@ -127,10 +127,10 @@ Module modReadDatabase
         Dim strSelectieTekst As String
         Try
             strSelectieTekst = frmMain.cmbRanges.SelectedItem.ToString
-            ' Element 0 is everything before the first "-", including the separator spaces, so a
+            ' Element 0 is everything before the first "-", trimmed of the separator spaces, so a
             ' range name containing "-" is cut short.
             strRangenaam = strSelectieTekst.Split("-")
-            dtGeselecteerdRange = DatabaseLeesDataTabel("SELECT * from ranges where rangename=?", strRangenaam(0))
+            dtGeselecteerdRange = DatabaseLeesDataTabel("SELECT * from ranges where rangename=?", Trim(strRangenaam(0)))
             ' With no matching row this throws before any global is set. A failure on a later
             ' field leaves the earlier fields changed.
             GlobintFrequencyLo = dtGeselecteerdRange.Rows(0).Item("freqlo")
