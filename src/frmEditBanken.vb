@@ -246,7 +246,7 @@ Public Class frmEditBanken
 
             myCommand.Dispose()
         Catch ex As Exception
-
+            MsgBox("Settings cannot be read. " & Err.Description, MsgBoxStyle.Critical)
         End Try
 
     End Sub

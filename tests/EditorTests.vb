@@ -66,6 +66,18 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Sub AChannelThatCantBeReadIsReported()
+        Run(Sub()
+                InBankEditor(Sub(editor) SelectSlot(editor, 1),
+                             Sub(box)
+                                 Assert.StartsWith("Settings cannot be read.", MessageText(box))
+                                 Answer(box, DialogResult.OK)
+                             End Sub)
+            End Sub,
+            Channel("Bank 1", 1, 146000000, "squelch=NULL"))
+    End Sub
+
+    <Fact>
     Sub MovingOntoAUsedSlotSwapsTheChannelsAndOntoAnEmptySlotMovesOne()
         Run(Sub()
                 InBankEditor(Sub(editor)
