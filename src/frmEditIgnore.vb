@@ -10,7 +10,7 @@ Public Class frmEditIgnore
         If dgridFrequencys.RowCount > 0 Then
             ' Cells(0) is the hidden freq column, so the delete matches the raw stored value
             ' rather than the formatted text shown.
-            DatabaseCommand("delete from ignorefreqs where freq=" & dgridFrequencys.Rows(dgridFrequencys.SelectedRows(0).Index).Cells(0).Value)
+            DatabaseCommand("delete from ignorefreqs where freq=?", dgridFrequencys.Rows(dgridFrequencys.SelectedRows(0).Index).Cells(0).Value)
             VulIgnoreScherm()
         End If
     End Sub
