@@ -22,7 +22,7 @@ Public Class frmImport
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
         Try
-            OpenFileDialog1.OpenFile()
+            OpenFileDialog1.OpenFile().Close()
             txtImportfile.Text = OpenFileDialog1.FileName.ToString
         Catch ex As Exception
             MsgBox(Err.Description)

@@ -195,8 +195,10 @@ Module modSchermRoutines
         End If
 
         'Plaats nieuw spectrum
-        frmMain.pnlSpectrum.CreateGraphics.FillRectangle(Brushes.LimeGreen, pix, 0, pixY, frmMain.pnlSpectrum.Height)
-        frmMain.pnlSpectrum.CreateGraphics.FillRectangle(Brushes.Black, pix, height, pixX, frmMain.pnlSpectrum.Height)
+        Using grSpectrum As Graphics = frmMain.pnlSpectrum.CreateGraphics
+            grSpectrum.FillRectangle(Brushes.LimeGreen, pix, 0, pixY, frmMain.pnlSpectrum.Height)
+            grSpectrum.FillRectangle(Brushes.Black, pix, height, pixX, frmMain.pnlSpectrum.Height)
+        End Using
 
     End Sub
 
