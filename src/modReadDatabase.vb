@@ -216,7 +216,7 @@ Module modReadDatabase
     End Function
 
     ''' <summary>
-    ''' Replaces DBNull in row 0 only: dates become 31-12-1899 (parsed in the current culture), text
+    ''' Replaces DBNull in row 0 only: dates become 31-12-1899 (whatever the culture), text
     ''' becomes "", Boolean becomes False and anything else becomes 0. Non-null text in row 0 is
     ''' trimmed. Later rows are left as read.
     ''' </summary>
@@ -225,7 +225,7 @@ Module modReadDatabase
         For Each dtKolom In dtTabel.Columns
             If Convert.IsDBNull(dtTabel.Rows(0).Item(dtKolom.ColumnName)) Then
                 If dtTabel.Columns(dtKolom.ColumnName).DataType Is Type.GetType("System.DateTime") Then
-                    dtTabel.Rows(0).Item(dtKolom.ColumnName) = Convert.ToDateTime("31-12-1899")
+                    dtTabel.Rows(0).Item(dtKolom.ColumnName) = New DateTime(1899, 12, 31)
                 ElseIf dtTabel.Columns(dtKolom.ColumnName).DataType Is Type.GetType("System.String") Then
                     dtTabel.Rows(0).Item(dtKolom.ColumnName) = ""
                 ElseIf dtTabel.Columns(dtKolom.ColumnName).DataType Is Type.GetType("System.Boolean") Then
