@@ -547,10 +547,11 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
                     DatabaseCommand(strSQL)
                 End If
             Next
-            SendCommand("LMP 0")
 
         Catch ex As Exception
             MsgBox("Settings cannot be read. " & Err.Description, MsgBoxStyle.Critical)
+        Finally
+            SendCommand("LMP 0")
         End Try
         Me.Cursor = Cursors.Default
 
@@ -626,10 +627,10 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
 
             Next
 
-            SendCommand("LMP 0")
-
         Catch ex As Exception
             MsgBox("Settings cannot be written. " & Err.Description, MsgBoxStyle.Critical)
+        Finally
+            SendCommand("LMP 0")
         End Try
         Me.Cursor = Cursors.Default
 
