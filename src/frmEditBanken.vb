@@ -105,7 +105,7 @@ Public Class frmEditBanken
 
             dgridKanalen.Rows(intKanaalnummer).Selected = True
         Catch ex As Exception
-
+            MsgBox("Settings cannot be read. " & Err.Description, MsgBoxStyle.Critical)
         End Try
         Me.Cursor = Cursors.Default
 

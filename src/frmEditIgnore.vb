@@ -42,6 +42,7 @@ Public Class frmEditIgnore
 
             dtapIgnore.Dispose()
         Catch ex As Exception
+            MsgBox("The ignore table cannot be read. " & Err.Description, MsgBoxStyle.Critical)
         End Try
 
         Cursor = Cursors.Default

@@ -35,7 +35,7 @@ Public Class frmEditRanges
             Next
             SQLadapter1.Dispose()
         Catch ex As Exception
-
+            MsgBox("Settings cannot be read. " & Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
 

@@ -11,8 +11,7 @@ Public Class frmLogfile
         Dim oTable As DataTable = New DataTable
         Dim oRow As DataRow
         Cursor = Cursors.WaitCursor
-        ' Any error while reading stops filling without a message, leaving the grid empty or
-        ' partial.
+        ' Any error while reading stops filling with a message, leaving the grid empty or partial.
         Try
             ' Entries are listed oldest first.
             Dim oAdapter As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter("SELECT * from logging order by timestamp", myConnection)
@@ -23,6 +22,7 @@ Public Class frmLogfile
             Next
             oAdapter.Dispose()
         Catch ex As Exception
+            MsgBox("The logfile cannot be read. " & Err.Description, MsgBoxStyle.Critical)
         End Try
         Cursor = Cursors.Default
     End Sub
