@@ -577,8 +577,8 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
             For intGeheugen = 0 To 399
                 SendCommand("MNA " & intGeheugen.ToString.PadLeft(3, "0") & ",")
                 SendCommand("MW 0," & intGeheugen.ToString.PadLeft(3, "0"))
-                ' 0.2506265664160401 is 100 / 399, the same scale as in ReadMemory.
-                lblStatus.Text = "Erasing memory " & (Int(0.2506265664160401 * (intGeheugen))).ToString & " %"
+                ' The same scale as in ReadMemory.
+                lblStatus.Text = "Erasing memory " & (Int(100 / 399 * (intGeheugen))).ToString & " %"
                 lblStatus.Refresh()
 
             Next
@@ -616,7 +616,7 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
                     strNAME = Mid(DataRow("freqdescription").ToString, 1, 8)
                 End If
                 SendCommand("MNA " & DataRow("channel").ToString.PadLeft(3, "0") &
-                            "," & strNAME.ToString)
+                            "," & strNAME)
 
                 'next channel
                 intKanaalnummer += 1

@@ -37,7 +37,7 @@ Public Class frmEditIgnore
             For Each drowIgnore In dttblIgnore.Rows
                 ' The raw value fills the hidden column that deletes use; the formatted value is
                 ' what the user sees.
-                dgridFrequencys.Rows.Add(drowIgnore("freq"), FormatFrequency(CDbl(drowIgnore("freq"))))
+                dgridFrequencys.Rows.Add(drowIgnore("freq"), FormatFrequency(drowIgnore("freq")))
             Next
 
             dtapIgnore.Dispose()

@@ -23,7 +23,7 @@ Public Class frmImport
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
         Try
             OpenFileDialog1.OpenFile().Close()
-            txtImportfile.Text = OpenFileDialog1.FileName.ToString
+            txtImportfile.Text = OpenFileDialog1.FileName
         Catch ex As Exception
             MsgBox(Err.Description)
         End Try
@@ -57,11 +57,11 @@ Public Class frmImport
             While Not wStream.EndOfStream
                 sRecord = wStream.ReadLine
                 GefilterdeString = sRecord.Split(";"c)
-                cFreq = GefilterdeString(0).ToString
-                cName = GefilterdeString(2).ToString
-                cDescription = GefilterdeString(3).ToString
+                cFreq = GefilterdeString(0)
+                cName = GefilterdeString(2)
+                cDescription = GefilterdeString(3)
                 ' Mode text matches regardless of case; an unknown mode is stored as 0.
-                Select Case GefilterdeString(1).ToUpper.ToString
+                Select Case GefilterdeString(1).ToUpper
                     Case "WFM"
                         cMode = 1
                     Case "AM"

@@ -18,7 +18,7 @@ Public Class frmLogfile
             oAdapter.Fill(oTable)
             dgridLogfile.Rows.Clear()
             For Each oRow In oTable.Rows()
-                dgridLogfile.Rows.Add(oRow("timestamp"), FormatFrequency(CDbl(oRow("frequency"))), oRow("group"), oRow("description"))
+                dgridLogfile.Rows.Add(oRow("timestamp"), FormatFrequency(oRow("frequency")), oRow("group"), oRow("description"))
             Next
             oAdapter.Dispose()
         Catch ex As Exception

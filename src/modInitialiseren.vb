@@ -233,7 +233,7 @@ Module modInitialiseren
         SendCommand("SQ 1," & GlobintSquelch.ToString.PadLeft(2, "0"c))
 
         ' Lees de lampstatus tegen de toestand van de radio in
-        If SendCommand("lmp").ToString.Contains("LMP 0") Then
+        If SendCommand("lmp").Contains("LMP 0") Then
             GlobStatusLamp = 0
         End If
 

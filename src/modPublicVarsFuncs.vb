@@ -153,7 +153,7 @@ Module modPublicVarsFuncs
                 ' into "" by DatabaseLeesDataTabel.
                 strChannelDescription = dtChannels.Rows(0).Item("freqdescription")
             End If
-            frmMain.lstLog.Items.Insert(0, Now.ToLongTimeString.ToString & _
+            frmMain.lstLog.Items.Insert(0, Now.ToLongTimeString & _
                                     FormatFrequency(GlobintFrequency).PadLeft(11, " ") & "  " & _
                                     strChannelNumber & "  " & _
                                     Left(strChannelDescription, 40))

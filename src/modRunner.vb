@@ -22,7 +22,7 @@ Module modRunner
             If GlobintDelayed > 0 Then
                 Pause = True
                 ' This is the remaining hold. A 5 second delay with 2 seconds elapsed leaves 3.
-                GlobintDelayed = (Conversion.Val(frmMain.cmbDelay.Text) - Now.Subtract(GlobdblDelayedStarttime).TotalSeconds)
+                GlobintDelayed = (Val(frmMain.cmbDelay.Text) - Now.Subtract(GlobdblDelayedStarttime).TotalSeconds)
             End If
 
             If GlobTaakSoort = "scanbank" And frmMain.chkUsePriorityScan.Checked = True And GloBdintPrioStaatAan = 0 Then
@@ -44,7 +44,7 @@ Module modRunner
             ' on. After an ignore skip that frequency was never tuned and the receiver still sits on
             ' the previous one, so there is no hit.
             If GlobboolBusy = True And GlobintFrequency = GlobLastSendFrequency Then
-                If SendCommand(("MD")).ToString.Substring(3, 1) <> GlobintMode.ToString Then
+                If SendCommand("MD").Substring(3, 1) <> GlobintMode.ToString Then
                     SendCommand("MD " & GlobintMode.ToString)
                 End If
 
@@ -125,7 +125,7 @@ Module modRunner
         Try
             ' The scan direction is ignored during a priority pass, which always runs upward.
             If GlobintBankScanDown = 1 And GloBdintPrioStaatAan = 0 Then
-                GlobintBankScanKanaalPositie += -1
+                GlobintBankScanKanaalPositie -= 1
 
             Else
                 GlobintBankScanKanaalPositie += 1
@@ -326,7 +326,7 @@ Module modRunner
         End While
         ' TIMEOUT is returned only when nothing arrived. A partial reply without CR is returned as
         ' it is.
-        If sec >= timeOut And Not SendCommand <> "" Then
+        If sec >= timeOut And SendCommand = "" Then
             SendCommand = "TIMEOUT"
         End If
         ' A reply of N plus CR is treated as a rejected command.
