@@ -60,7 +60,6 @@ Public Class frmEditBanken
     Private Sub VulKanalenGrid()
         Dim DataRow As System.Data.DataRow
         Dim DataTable As New DataTable
-        Dim DataSet As New DataSet
         Dim myCommand As OleDbDataAdapter
 
         Me.Cursor = Cursors.WaitCursor
@@ -188,7 +187,6 @@ Public Class frmEditBanken
 
         Dim DataRow As System.Data.DataRow
         Dim DataTable As New DataTable
-        Dim DataSet As New DataSet
         Dim myCommand As OleDbDataAdapter
 
         Try
@@ -560,7 +558,6 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
     Sub WriteMemory()
         Dim DataRow As System.Data.DataRow
         Dim DataTable As New DataTable
-        Dim DataSet As New DataSet
         Dim myCommand As OleDbDataAdapter
         ' This local counter hides the field of the same name and only counts written channels for
         ' progress.

@@ -21,7 +21,6 @@ Public Class frmEditIgnore
 
     Private Sub VulIgnoreScherm()
         Dim dtapIgnore As OleDb.OleDbDataAdapter
-        Dim dsetIgnore As New DataSet
         Dim dttblIgnore As New DataTable
         Dim drowIgnore As DataRow
 

@@ -4,7 +4,6 @@ Imports System.Data.OleDb
 Public Class frmEditRanges
 
     Sub Initialiseren(ByVal strRangename As String)
-        Dim MyDataSet As New DataSet
         Dim MyDataTable As New DataTable
 
         'Stepsizes invullen

@@ -7,7 +7,6 @@ Public Class frmLogfile
 
 
     Private Sub frmLogfile_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim oDataset As DataSet = New DataSet
         Dim oTable As DataTable = New DataTable
         Dim oRow As DataRow
         Cursor = Cursors.WaitCursor

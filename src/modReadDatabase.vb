@@ -10,7 +10,6 @@ Module modReadDatabase
     ''' </summary>
     Public Sub LeesBanken(ByRef cmbCombobox As ComboBox)
         Dim oAdapt As System.Data.OleDb.OleDbDataAdapter
-        Dim oDataSet As New DataSet
         Dim oDataRow As DataRow
         Dim oDataTable As New DataTable
         Dim strSQL As String
@@ -34,7 +33,6 @@ Module modReadDatabase
     ''' </summary>
     Public Sub LeesKanalen(ByRef cmbCombobox As Object, ByVal strBanknaam As String)
         Dim oAdapt As System.Data.OleDb.OleDbDataAdapter
-        Dim oDataSet As New DataSet
         Dim oKanalenTabel As New DataTable
         Dim oKanalenTabel_Priority1 As New DataTable
         Dim oDataRow As DataRow
@@ -101,7 +99,6 @@ Module modReadDatabase
 
     Public Sub LeesRanges()
         Dim oAdapt As System.Data.OleDb.OleDbDataAdapter
-        Dim oDataSet As New DataSet
         Dim oDataRow As DataRow
         Dim oDataTable As New DataTable
         Dim strSQL As String
@@ -176,7 +173,7 @@ Module modReadDatabase
     ''' </summary>
     Function DatabaseLeesDataTabel(ByVal strSql As String) As DataTable
         Dim dtGeleverdeTabel As New DataTable
-        Dim oOleDbAdapt As New System.Data.OleDb.OleDbDataAdapter
+        Dim oOleDbAdapt As System.Data.OleDb.OleDbDataAdapter
 
         Try
             oOleDbAdapt = New System.Data.OleDb.OleDbDataAdapter(strSql, GlobstrConnstring)
@@ -195,7 +192,7 @@ Module modReadDatabase
 
     Function DatabaseLeesDataTabel(ByVal strSql As String, ByVal ParamArray arrParameters() As Object) As DataTable
         Dim dtGeleverdeTabel As New DataTable
-        Dim oOleDbAdapt As New System.Data.OleDb.OleDbDataAdapter
+        Dim oOleDbAdapt As System.Data.OleDb.OleDbDataAdapter
 
         Try
             oOleDbAdapt = New System.Data.OleDb.OleDbDataAdapter(strSql, GlobstrConnstring)

@@ -8,11 +8,6 @@ Module modRunner
         frmMain.Timer1.Stop()
         Try
 
-            Dim tnow As Long
-            tnow = Date.Now.Ticks
-            Dim timeOut As Integer = 2     ' Seconds
-            Dim sec As Long = 0
-            Dim antw As Integer = 0
             Threading.Thread.Sleep(frmMain.trkScanSpeed.Value)
 
             ReadBusySignal()

@@ -62,9 +62,6 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbDataAdapter
         Inherits DbDataAdapter
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal strSql As String, ByVal oConnection As OleDbConnection)
             MyBase.SelectCommand = New SqliteCommand(strSql, oConnection.Sqlite)
         End Sub
