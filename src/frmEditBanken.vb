@@ -49,8 +49,7 @@ Public Class frmEditBanken
         Dim selectie As Integer
 
         selectie = MsgBox("Are you sure to delete this bank with all the channels in it?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Delete bank")
-        'Ok = 1, Cancel = 2
-        If selectie = 1 Then
+        If selectie = MsgBoxResult.Ok Then
             ' Removes every channel row with this bank name.
             DatabaseCommand("delete from channels where bankname='" & SqlTekst(cmbBankList.Text) & "'")
             LeesBanken(cmbBankList)
@@ -366,8 +365,7 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
         Dim selectie As Integer
 
         selectie = MsgBox("Are you sure to delete this channel?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Delete bank")
-        'Ok = 1, Cancel = 2
-        If selectie = 1 Then
+        If selectie = MsgBoxResult.Ok Then
             DatabaseCommand("delete from channels where channel = " & _
                             intKanaalnummer & " and bankname='" & SqlTekst(cmbBankList.Text) & "'")
             VulKanalenGrid()
@@ -441,9 +439,8 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
     Private Sub butReadMemory_Click(sender As Object, e As EventArgs) Handles butReadMemory.Click
         Dim selectie As Integer
 
-        selectie = MsgBox("The memory of the receiver will be stored in the current bank." & Chr(13) & Chr(10) & "Would you like to continue?", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Read memomory")
-        'Yes = 6
-        If selectie = 6 Then
+        selectie = MsgBox("The memory of the receiver will be stored in the current bank." & vbCrLf & "Would you like to continue?", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Read memomory")
+        If selectie = MsgBoxResult.Yes Then
             ReadMemory()
             VulKanalenGrid()
             ' The selection resets to channel 0 after a transfer.
@@ -456,9 +453,8 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
     Private Sub butWriteMemory_Click(sender As Object, e As EventArgs) Handles butWriteMemory.Click
         Dim selectie As Integer
 
-        selectie = MsgBox("Would you like to store this bank into the receiver memory?" & Chr(13) & Chr(10) & "The current receivers memory will be lost!", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Write memomory")
-        'Yes = 6
-        If selectie = 6 Then
+        selectie = MsgBox("Would you like to store this bank into the receiver memory?" & vbCrLf & "The current receivers memory will be lost!", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Write memomory")
+        If selectie = MsgBoxResult.Yes Then
             WriteMemory()
             VulKanalenGrid()
             intKanaalnummer = 0
