@@ -36,7 +36,7 @@ Partial Class frmEditRanges
         Me.Label11 = New System.Windows.Forms.Label()
         Me.cmbMode = New System.Windows.Forms.ComboBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.butNewRange = New System.Windows.Forms.Button()
         Me.GroupBox2.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -178,15 +178,15 @@ Partial Class frmEditRanges
         Me.GroupBox2.TabIndex = 46
         Me.GroupBox2.TabStop = False
         '
-        'Button1
+        'butNewRange
         '
-        Me.Button1.Location = New System.Drawing.Point(18, 193)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(77, 25)
-        Me.Button1.TabIndex = 50
-        Me.Button1.TabStop = False
-        Me.Button1.Text = "New range"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.butNewRange.Location = New System.Drawing.Point(18, 193)
+        Me.butNewRange.Name = "butNewRange"
+        Me.butNewRange.Size = New System.Drawing.Size(77, 25)
+        Me.butNewRange.TabIndex = 50
+        Me.butNewRange.TabStop = False
+        Me.butNewRange.Text = "New range"
+        Me.butNewRange.UseVisualStyleBackColor = True
         '
         'frmEditRanges
         '
@@ -194,7 +194,7 @@ Partial Class frmEditRanges
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(356, 235)
         Me.ControlBox = False
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.butNewRange)
         Me.Controls.Add(Me.butCancel)
         Me.Controls.Add(Me.butSaveRange)
         Me.Controls.Add(Me.butDeleteRange)
@@ -225,5 +225,5 @@ Partial Class frmEditRanges
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents cmbMode As System.Windows.Forms.ComboBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents butNewRange As System.Windows.Forms.Button
 End Class

@@ -49,7 +49,7 @@ Public Class frmEditRanges
 
     End Sub
 
-    Private Sub txtFreq_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFreqLow.KeyPress
+    Private Sub txtFreqLow_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFreqLow.KeyPress
         ' Allow only numbers in box.
         If Asc(e.KeyChar) <> 13 AndAlso Asc(e.KeyChar) <> 8 AndAlso Asc(e.KeyChar) <> 46 AndAlso Not IsNumeric(e.KeyChar) Then
             e.Handled = True
@@ -61,7 +61,7 @@ Public Class frmEditRanges
         End If
     End Sub
 
-    Private Sub txtShiftMHZ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFreqHigh.KeyPress
+    Private Sub txtFreqHigh_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFreqHigh.KeyPress
         ' Allow only numbers in box.
         If Asc(e.KeyChar) <> 13 AndAlso Asc(e.KeyChar) <> 8 AndAlso Asc(e.KeyChar) <> 46 AndAlso Not IsNumeric(e.KeyChar) Then
             e.Handled = True
@@ -73,7 +73,7 @@ Public Class frmEditRanges
         End If
     End Sub
 
-    Private Sub butSaveChannel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butSaveRange.Click
+    Private Sub butSaveRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butSaveRange.Click
 
         Try
             Dim strSQLquery As String
@@ -106,7 +106,7 @@ Public Class frmEditRanges
         End Try
     End Sub
 
-    Private Sub butDeleteChannel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butDeleteRange.Click
+    Private Sub butDeleteRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butDeleteRange.Click
 
         If MsgBox("Are you sure to delete this range?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Delete bank") = MsgBoxResult.Ok Then
             ' Deletes by the name currently in the text box.
@@ -116,7 +116,7 @@ Public Class frmEditRanges
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub butNewRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butNewRange.Click
 
         ' nieuwe range opzetten
         txtRangeName.Text = ""

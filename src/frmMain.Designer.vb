@@ -30,7 +30,7 @@ Partial Class frmMain
         Me.lblCTCSS = New System.Windows.Forms.Label
         Me.lblDCS = New System.Windows.Forms.Label
         Me.lblTone = New System.Windows.Forms.Label
-        Me.lplPriority = New System.Windows.Forms.Label
+        Me.lblPriority = New System.Windows.Forms.Label
         Me.lblCallCounterText = New System.Windows.Forms.Label
         Me.lblCallcounter = New System.Windows.Forms.Label
         Me.lblKanaalnaam = New System.Windows.Forms.Label
@@ -178,7 +178,7 @@ Partial Class frmMain
         Me.Panel1.Controls.Add(Me.lblCTCSS)
         Me.Panel1.Controls.Add(Me.lblDCS)
         Me.Panel1.Controls.Add(Me.lblTone)
-        Me.Panel1.Controls.Add(Me.lplPriority)
+        Me.Panel1.Controls.Add(Me.lblPriority)
         Me.Panel1.Controls.Add(Me.lblCallCounterText)
         Me.Panel1.Controls.Add(Me.lblCallcounter)
         Me.Panel1.Controls.Add(Me.lblKanaalnaam)
@@ -236,17 +236,17 @@ Partial Class frmMain
         Me.lblTone.TabIndex = 50
         Me.lblTone.Text = "TONE"
         '
-        'lplPriority
+        'lblPriority
         '
-        Me.lplPriority.AutoSize = True
-        Me.lplPriority.BackColor = System.Drawing.Color.Transparent
-        Me.lplPriority.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lplPriority.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(160, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.lplPriority.Location = New System.Drawing.Point(269, 12)
-        Me.lplPriority.Name = "lplPriority"
-        Me.lplPriority.Size = New System.Drawing.Size(58, 13)
-        Me.lplPriority.TabIndex = 49
-        Me.lplPriority.Text = "PRIORITY"
+        Me.lblPriority.AutoSize = True
+        Me.lblPriority.BackColor = System.Drawing.Color.Transparent
+        Me.lblPriority.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPriority.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(160, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.lblPriority.Location = New System.Drawing.Point(269, 12)
+        Me.lblPriority.Name = "lblPriority"
+        Me.lblPriority.Size = New System.Drawing.Size(58, 13)
+        Me.lblPriority.TabIndex = 49
+        Me.lblPriority.Text = "PRIORITY"
         '
         'lblCallCounterText
         '
@@ -1464,7 +1464,7 @@ Partial Class frmMain
     Friend WithEvents cmbBanken As System.Windows.Forms.ComboBox
     Friend WithEvents lblCallCounterText As System.Windows.Forms.Label
     Friend WithEvents lblCallcounter As System.Windows.Forms.Label
-    Friend WithEvents lplPriority As System.Windows.Forms.Label
+    Friend WithEvents lblPriority As System.Windows.Forms.Label
     Friend WithEvents cmbPriorityInterval As System.Windows.Forms.ComboBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents chkUsePriorityScan As System.Windows.Forms.CheckBox

@@ -51,7 +51,7 @@ Public Class frmMain
         GlobTaakSoort = "keyboard"
     End Sub
 
-    Private Sub butNum1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butNum1.Click, butNum0.Click, butNum9.Click, butNum8.Click, butNum7.Click, butNum6.Click, butNum5.Click, butNum4.Click, butNum3.Click, butNum2.Click, ButNumBack.Click, butNumClear.Click
+    Private Sub butNum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butNum1.Click, butNum0.Click, butNum9.Click, butNum8.Click, butNum7.Click, butNum6.Click, butNum5.Click, butNum4.Click, butNum3.Click, butNum2.Click, ButNumBack.Click, butNumClear.Click
         Dim strHuidigegetal As String
         strHuidigegetal = ""
         ' Typing after any other task, or pressing Clear, starts a fresh number instead of

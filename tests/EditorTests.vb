@@ -252,7 +252,7 @@ Public Class EditorTests
                 WithDialogs(Sub() Window.butRangeEdit.PerformClick(),
                             Sub(f)
                                 Dim editor As frmEditRanges = f
-                                editor.Button1.PerformClick()
+                                editor.butNewRange.PerformClick()
                                 Assert.Equal({"", "0", "0"}, {editor.txtRangeName.Text, editor.txtFreqLow.Text, editor.txtFreqHigh.Text})
                                 editor.txtRangeName.Text = "70 cm"
                                 editor.txtFreqLow.Text = "430"
