@@ -31,7 +31,7 @@ Public Class frmEditBanken
         Return Replace(strWaarde, "'", "''")
     End Function
 
-    Private Sub cmbBanks_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbBankList.SelectedIndexChanged
+    Private Sub cmbBankList_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbBankList.SelectedIndexChanged
         Call VulKanalenGrid()
         ' Loads the fields for the selected channel of the new bank.
         dgridKanalen_Click(sender, e)
@@ -555,9 +555,8 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
         Dim DataRow As System.Data.DataRow
         Dim DataTable As New DataTable
         Dim myCommand As OleDbDataAdapter
-        ' This local counter hides the field of the same name and only counts written channels for
-        ' progress.
-        Dim intKanaalnummer As Integer
+        ' Counts written channels for progress.
+        Dim intAantalGeschreven As Integer
         Dim strSQL As String
         Dim strNAME As String
 
@@ -580,7 +579,7 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
             strSQL = "SELECT * from channels where freq>0 and bankname='" & SqlTekst(cmbBankList.Text) & "' order by channel asc"
             myCommand = New OleDbDataAdapter(strSQL, myConnection)
             myCommand.Fill(DataTable)
-            intKanaalnummer = 0
+            intAantalGeschreven = 0
 
             For Each DataRow In DataTable.Rows
                 'Fill frequency parameters
@@ -612,10 +611,10 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
                             "," & strNAME)
 
                 'next channel
-                intKanaalnummer += 1
+                intAantalGeschreven += 1
 
                 ' Runs only inside the loop, so an empty bank never divides by zero.
-                lblStatus.Text = "Writing memory " & (Int(100 / DataTable.Rows.Count * intKanaalnummer)).ToString & " %"
+                lblStatus.Text = "Writing memory " & (Int(100 / DataTable.Rows.Count * intAantalGeschreven)).ToString & " %"
                 lblStatus.Refresh()
 
             Next
@@ -635,8 +634,7 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
 
     Private Sub butSortFrequency_Click(sender As Object, e As EventArgs) Handles butSortName.Click, butSortFrequency.Click
         Dim DataTable As New DataTable
-        ' This local counter hides the field of the same name.
-        Dim intKanaalnummer As Integer
+        Dim intNieuwNummer As Integer
         Dim strSQL As String
         Dim myCommand As OleDbDataAdapter
 
@@ -650,14 +648,14 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
             End If
             myCommand = New OleDbDataAdapter(strSQL, myConnection)
             myCommand.Fill(DataTable)
-            intKanaalnummer = 0
+            intNieuwNummer = 0
 
             ' Renumbers the rows by id in sort order from 0, so the channels become contiguous and
             ' gaps close up.
             For Each id In DataTable.Rows
-                strSQL = "UPDATE channels SET channel=" & intKanaalnummer & " where bankname='" & SqlTekst(cmbBankList.Text) & "' and id=" & id.Item("id")
+                strSQL = "UPDATE channels SET channel=" & intNieuwNummer & " where bankname='" & SqlTekst(cmbBankList.Text) & "' and id=" & id.Item("id")
                 DatabaseCommand(strSQL)
-                intKanaalnummer += 1
+                intNieuwNummer += 1
             Next
             VulKanalenGrid()
 

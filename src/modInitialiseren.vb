@@ -195,20 +195,20 @@ Module modInitialiseren
     Sub ZoekOntvanger()
         ' Zoekt de ontvanger op de verschillende comm poorten tot 
         ' de ontvanger gevonden is
-        Dim taglist As New ArrayList
+        Dim arrPortNames As ArrayList
         Dim strPort As String = ""
-        Dim ctlTxt As String = ""
+        Dim strReply As String = ""
         Dim gevonden As Boolean = False
 
-        taglist = objSerialPort.GetPortNames()
+        arrPortNames = objSerialPort.GetPortNames()
         Try
-            For Each strPort In taglist
+            For Each strPort In arrPortNames
                 objSerialPort.Initialise(strPort)
                 Try
-                    ctlTxt = SendCommand("id")
+                    strReply = SendCommand("id")
                     ' The first port whose id reply contains TH-F6 or TH-F7 is used. A port that
                     ' throws is skipped and the next one is tried.
-                    If ctlTxt.Contains("TH-F6") Or ctlTxt.Contains("TH-F7") Then
+                    If strReply.Contains("TH-F6") Or strReply.Contains("TH-F7") Then
                         gevonden = True
                         frmMain.MenuStrip1.Items(1).Text = objSerialPort.Received
                         Exit For

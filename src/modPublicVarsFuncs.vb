@@ -21,7 +21,7 @@ Module modPublicVarsFuncs
     ''' LeesIgnoreFrequencies keys this table on its first column.
     ''' </summary>
     Public GlobdtIgnoreFrequencies As New DataTable
-    Public GlobdblDelayedStarttime As DateTime
+    Public GlobDelayedStarttime As DateTime
     Public objSerialPort As New clsSerial
 
     Public GlobTaakSoort As String = "None"
@@ -42,7 +42,7 @@ Module modPublicVarsFuncs
     Public GloBdintPrioAantalKanalen As Integer = 0
     Public GloBdintPrioOudeZoekpositie As Integer = 0
     Public GloBdintPrioStaatAan As Integer = 0
-    Public GloBdintPrioStartTime As Date = Now
+    Public GloBdPrioStartTime As Date = Now
 
     ' kanalen uit banddata.mdb
     Public GlobintKanaalNumber As Integer = 0

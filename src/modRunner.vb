@@ -17,11 +17,11 @@ Module modRunner
             If GlobintDelayed > 0 Then
                 Pause = True
                 ' This is the remaining hold. A 5 second delay with 2 seconds elapsed leaves 3.
-                GlobintDelayed = (Val(frmMain.cmbDelay.Text) - Now.Subtract(GlobdblDelayedStarttime).TotalSeconds)
+                GlobintDelayed = (Val(frmMain.cmbDelay.Text) - Now.Subtract(GlobDelayedStarttime).TotalSeconds)
             End If
 
             If GlobTaakSoort = "scanbank" And frmMain.chkUsePriorityScan.Checked = True And GloBdintPrioStaatAan = 0 Then
-                If Date.Now.Subtract(GloBdintPrioStartTime).TotalSeconds > Val(frmMain.cmbPriorityInterval.Text) Then
+                If Date.Now.Subtract(GloBdPrioStartTime).TotalSeconds > Val(frmMain.cmbPriorityInterval.Text) Then
                     GloBdintPrioOudeZoekpositie = GlobintBankScanKanaalPositie
                     ' Priority channels are the last GloBdintPrioAantalKanalen rows. With 20 rows
                     ' and 3 priority rows, the position is set to 16 and Scanbank increments it to
@@ -61,7 +61,7 @@ Module modRunner
 
                         Pause = Pause
                     Else
-                        GlobdblDelayedStarttime = Now()
+                        GlobDelayedStarttime = Now()
                         GlobintDelayed = Val(frmMain.cmbDelay.Text)
 
                     End If
@@ -137,7 +137,7 @@ Module modRunner
                 ' interval restarts.
                 If GlobintBankScanKanaalPositie >= GlobdtScanBankKanalen.Rows.Count Then
                     GlobintBankScanKanaalPositie = GloBdintPrioOudeZoekpositie
-                    GloBdintPrioStartTime = Date.Now
+                    GloBdPrioStartTime = Date.Now
                     GloBdintPrioStaatAan = 0
 
                 End If

@@ -25,11 +25,11 @@ Module modSchermRoutines
             frmMain.lblFrequency.Text = FormatFrequency(GlobintFrequency)
 
             If GlobintKanaalPriority = 1 Then
-                .lplPriority.Font = New Font(.lplPriority.Font, FontStyle.Bold)
-                .lplPriority.ForeColor = Color.Black
+                .lblPriority.Font = New Font(.lblPriority.Font, FontStyle.Bold)
+                .lblPriority.ForeColor = Color.Black
             Else
-                .lplPriority.Font = New Font(.lplPriority.Font, FontStyle.Regular)
-                .lplPriority.ForeColor = dispColor
+                .lblPriority.Font = New Font(.lblPriority.Font, FontStyle.Regular)
+                .lblPriority.ForeColor = dispColor
             End If
 
             ' A count of zero or below shows "--".
@@ -167,24 +167,24 @@ Module modSchermRoutines
         Dim intPosY As Integer
         Dim aantal As Double
         Dim teller As Double
-        Dim pixperMhz As Double
+        Dim pixPerStep As Double
         Dim pix As Integer
         Dim pixX As Integer
         Dim pixY As Integer
         Dim height As Integer
 
-        ' Counts the range in tuning steps, so pixperMhz holds pixels per step. Hi must exceed Lo:
-        ' an empty range divides by zero, and the Integer conversions below then throw.
+        ' Counts the range in tuning steps. Hi must exceed Lo: an empty range divides by zero, and
+        ' the Integer conversions below then throw.
         aantal = (GlobintFrequencyHi - GlobintFrequencyLo) / FormatStep(GlobintStepSize)
         teller = (GlobintFrequency - GlobintFrequencyLo) / FormatStep(GlobintStepSize)
-        pixperMhz = frmMain.pnlSpectrum.Width / aantal
+        pixPerStep = frmMain.pnlSpectrum.Width / aantal
         ' With a panel width of 300 and a range of 80 steps, each step is 3.75 pixels, so a
         ' frequency 40 steps above Lo lands at x 150.
-        pix = CType(pixperMhz * teller, Integer)
-        pixX = CType(pixperMhz * 0.6, Integer)
+        pix = CType(pixPerStep * teller, Integer)
+        pixX = CType(pixPerStep * 0.6, Integer)
         ' Keeps the marker at least one pixel wide when a step is narrower than about 1.7 pixels.
         If pixX < 1 Then pixX = 1
-        pixY = CType(pixperMhz * 2, Integer)
+        pixY = CType(pixPerStep * 2, Integer)
         ' This is an integer fifth of the panel height. With a height of 50, the black marker
         ' starts at 10 when busy (four fifths tall) and at 40 when idle (one fifth tall).
         intPosY = frmMain.pnlSpectrum.Height / 5

@@ -98,7 +98,7 @@ Public Class MainWindowTests
     Sub PriorityChannelsAreVisitedEachIntervalThenTheScanGoesOnWhereItWas()
         Run(Sub()
                 Window.chkUsePriorityScan.Checked = True    ' every 2 secs
-                GloBdintPrioStartTime = Now
+                GloBdPrioStartTime = Now
                 Tick()
                 Assert.Equal(146100000, GlobintFrequency)
                 Threading.Thread.Sleep(2100)
@@ -119,7 +119,7 @@ Public Class MainWindowTests
     Sub StopScanDuringAPriorityVisitStaysOnThatChannel()
         Run(Sub()
                 Window.chkUsePriorityScan.Checked = True
-                GloBdintPrioStartTime = Now.AddSeconds(-3)
+                GloBdPrioStartTime = Now.AddSeconds(-3)
                 Tick()      ' the priority visit: channel 1's copy after the bank's rows
                 Window.butScanBank.PerformClick()       ' Stop scan
                 Tick(2)

@@ -62,7 +62,7 @@ Module Program
         GlobboolBusy = False
         GlobForceScan = True
         GloBdintPrioStaatAan = 0
-        GloBdintPrioStartTime = Now
+        GloBdPrioStartTime = Now
         GlobLastSendATT = 0
         GlobLastSendSquelch = 0
         GlobLastSendFrequency = 0
