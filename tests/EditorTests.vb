@@ -1,5 +1,3 @@
-Imports System.Linq
-
 ''' <summary>
 ''' The editors, opened as the main window opens them. Bank 1 holds channel 0 on 145.500 MHz.
 ''' </summary>

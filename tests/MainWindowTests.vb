@@ -1,7 +1,5 @@
-Imports System.Linq
-
 ''' <summary>
-''' The main window's jobs. Bank 1 holds channel 0 on 145.500 MHz, which is on the air.
+''' What the main window does. Bank 1 holds channel 0 on 145.500 MHz, which is on the air.
 ''' </summary>
 Public Class MainWindowTests
 
