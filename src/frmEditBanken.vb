@@ -652,8 +652,8 @@ Handles txtFreq.KeyPress, txtShiftMHZ.KeyPress
 
             ' Renumbers the rows by id in sort order from 0, so the channels become contiguous and
             ' gaps close up.
-            For Each id In DataTable.Rows
-                strSQL = "UPDATE channels SET channel=" & intNieuwNummer & " where bankname='" & SqlTekst(cmbBankList.Text) & "' and id=" & id.Item("id")
+            For Each Rij In DataTable.Rows
+                strSQL = "UPDATE channels SET channel=" & intNieuwNummer & " where bankname='" & SqlTekst(cmbBankList.Text) & "' and id=" & Rij.Item("id")
                 DatabaseCommand(strSQL)
                 intNieuwNummer += 1
             Next

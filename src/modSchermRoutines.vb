@@ -204,7 +204,6 @@ Module modSchermRoutines
 
     'Format frequency
     Public Function FormatFrequency(ByVal dblTemp As Double) As String
-        Dim strTemp As String = ""
         Dim intX As Integer
         Dim intY As Integer
 
@@ -213,8 +212,7 @@ Module modSchermRoutines
         intX = CInt(Int(dblTemp / 1000000))
         intY = CInt((dblTemp - (intX * 1000000)) / 10)
 
-        strTemp = intX.ToString & "." & intY.ToString("00000")
-        Return strTemp
+        Return intX.ToString & "." & intY.ToString("00000")
     End Function
 
 End Module
